@@ -1,0 +1,57 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents ファイルFToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem開く As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ツールTToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ヘルプHToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem印刷 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem印刷プレビュー As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItem最近使ったファイル As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItem終了 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItemReadme As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemバージョン情報 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItemイベントビューアーを開く As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItemFileHistory1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItemFileHistory2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItemFileHistory3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItemFileHistory4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItemFileHistory5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItemFileHistory6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItemFileHistory7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItemFileHistory8 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItemFileHistory9 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemFileHistoryクリア As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripButton開く As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButton印刷 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton印刷プレビュー As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemWebサイト As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItemダウンロードサイト As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItem更新プログラムの確認 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmbMonth As System.Windows.Forms.ComboBox
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPageLog As System.Windows.Forms.TabPage
+    Friend WithEvents ListView1 As System.Windows.Forms.ListView
+    Friend WithEvents TabPageStEd As System.Windows.Forms.TabPage
+    Friend WithEvents ListView2 As System.Windows.Forms.ListView
+    Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripProgressBar1 As System.Windows.Forms.ToolStripProgressBar
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents PrintDocument1 As Drawing.Printing.PrintDocument
+    Friend WithEvents PrintPreviewDialog1 As System.Windows.Forms.PrintPreviewDialog
+    Friend WithEvents MenuItemオプション As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItemイベントログ取得 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+End Class
