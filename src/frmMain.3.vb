@@ -370,7 +370,7 @@ Err_Exit:
         Next
 
         For lngI As Integer = 1 To 10
-            ' History uses indexes 1 to 10, so ArrFileHistory needs an upper bound of at least 10.
+            ' History uses indexes 1 to 10 of ArrFileHistory.
             ArrFileHistory(lngI) = Fun_IniGet("FileHistory", CStr(lngI), "", "")
         Next
         Fun_FileHistoryMenu()

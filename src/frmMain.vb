@@ -65,9 +65,8 @@ Partial Public Class frmMain
     Private strInputFile As String
     Private blnUserEdit As Boolean
     ''' <summary>
-    ''' Dim at class level makes this field Private. It has no size, so the array is Nothing until
-    ''' it is assigned, and reading its Length or an element before then throws.
+    ''' Dim at class level makes this field Private. The file history uses slots 1 to 10.
     ''' </summary>
-    Dim ArrFileHistory() As String
+    Dim ArrFileHistory(10) As String
 
 End Class
