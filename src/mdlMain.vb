@@ -108,6 +108,9 @@ Module mdlMain
         ' 自由入力領域
         strPrintFreeInput = Fun_IniGet("Setting", "PrintFreeInput", "", "")
 
+        ' 更新確認用URL
+        strVerIniURL = Fun_IniGet("Setting", "VerIniURL", strVerIniURL, "")
+
         ' ライセンスキーチェック
         If Not Fun_LicenseKeyCheck() Then End
 
