@@ -8,6 +8,8 @@ for lib in kernel32 Shell32; do
 done
 export LD_LIBRARY_PATH="$STUBS/lib${LD_LIBRARY_PATH:+:$LD_LIBRARY_PATH}"
 export PATH="$STUBS/bin:$PATH"
+# Mono's Encoding.Default (the .log and CSV files) is ASCII unless the C library has the locale.
+locale -a | grep -qi '^ja_JP.utf8$' || localedef -i ja_JP -f UTF-8 ja_JP.UTF-8
 export LANG=ja_JP.UTF-8 MONO_IOMAP=all
 export MONO_EVENTLOG_TYPE="${MONO_EVENTLOG_TYPE:-local:$STUBS/eventlog}"
 if [ -z "$DISPLAY" ]; then
