@@ -46,6 +46,12 @@ Module App
                End Sub)
     End Sub
 
+    ''' <summary>Opens the file from File > 開く, as a user picks it.</summary>
+    Sub OpenFile(m As frmMain, file As String)
+        AnswerFile(file)
+        m.MenuItem開く.PerformClick()
+    End Sub
+
     ''' <summary>
     ''' Installs the shipped ini with the given lines added to its [Setting] section, starts the
     ''' program, runs body once the main window is up, then closes the window.

@@ -8,8 +8,7 @@ Public Class HistoryTests
         Dim c = TempFile("c.log", "2026/11/04 09:00:00,起動,")
         Run(Sub(m)
                 For Each file In {a, b, c, a}
-                    AnswerFile(file)
-                    m.MenuItem開く.PerformClick()
+                    OpenFile(m, file)
                 Next
                 Assert.Equal({"&1: " & a, "&2: " & c, "&3: " & b}, {m.MenuItemFileHistory1.Text, m.MenuItemFileHistory2.Text, m.MenuItemFileHistory3.Text})
                 Assert.False(m.MenuItemFileHistory4.Available)
@@ -31,8 +30,7 @@ Public Class HistoryTests
         Dim log = TempFile("eleventh.log", "2026/11/02 09:00:00,起動,")
         Run(Sub(m)
                 Assert.Equal("&10: /old/10.log", m.MenuItemFileHistory10.Text)
-                AnswerFile(log)
-                m.MenuItem開く.PerformClick()
+                OpenFile(m, log)
                 Assert.Equal({"&1: " & log, "&2: /old/1.log", "&10: /old/9.log"}, {m.MenuItemFileHistory1.Text, m.MenuItemFileHistory2.Text, m.MenuItemFileHistory10.Text})
             End Sub, {"AutoLogGet=0", "WarningMsgOff=1", "[FileHistory]"}.Concat(Enumerable.Range(1, 10).Select(Function(i) i & "=/old/" & i & ".log")).ToArray())
     End Sub
