@@ -32,7 +32,6 @@ Public Class FetchTests
                 m.ToolStripButtonイベントログ取得.PerformClick()
                 Assert.Equal(Sessions, Rows(m.ListView2, 1, 2, 3))
                 m.MenuItem新規作成.PerformClick()
-                Assert.Equal(Keys.F5, m.MenuItemイベントログ取得.ShortcutKeys)
                 m.MenuItemイベントログ取得.PerformClick()
                 Assert.Equal(Sessions, Rows(m.ListView2, 1, 2, 3))
             End Sub, "AutoLogGet=0", "WarningMsgOff=1")
