@@ -63,6 +63,7 @@ static int find_section(char **lines, int n, const char *section)
 static int find_key(char **lines, int n, int sec, const char *key, int *end)
 {
     int i;
+    *end = sec + 1;
     for (i = sec + 1; i < n; i++) {
         char tmp[MAXLINE], *t, *eq;
         strcpy(tmp, lines[i]);
@@ -70,11 +71,10 @@ static int find_key(char **lines, int n, int sec, const char *key, int *end)
         if (*t == '[') break;
         if ((eq = strchr(t, '=')) != NULL) {
             *eq = '\0';
-            if (strcasecmp(trim(t), key) == 0) { *end = i; return i; }
+            if (strcasecmp(trim(t), key) == 0) return i;
         }
         if (*t) *end = i + 1;
     }
-    if (*end < sec + 1) *end = sec + 1;
     return -1;
 }
 
@@ -87,7 +87,7 @@ int GetPrivateProfileStringA(const char *section, const char *key, const char *d
                              char *ret, int size, const char *file)
 {
     char *lines[MAXLINES], value[MAXLINE];
-    int n = read_lines(file, lines), sec, k, end = 0, len;
+    int n = read_lines(file, lines), sec, k, end, len;
     strncpy(value, def ? def : "", sizeof value - 1);
     value[sizeof value - 1] = '\0';
     if (n >= 0) {
@@ -108,7 +108,7 @@ int WritePrivateProfileStringA(const char *section, const char *key, const char 
                                const char *file)
 {
     char *lines[MAXLINES + 2], path[MAXLINE], entry[MAXLINE];
-    int n = read_lines(file, lines), sec, k, end = 0, i;
+    int n = read_lines(file, lines), sec, k, end, i;
     FILE *f;
     if (n < 0) n = 0;
     snprintf(entry, sizeof entry, "%s=%s", key, value ? value : "");

@@ -52,6 +52,13 @@ Module App
         m.MenuItem開く.PerformClick()
     End Sub
 
+    ''' <summary>Opens the file, then fetches the event log onto it, which leaves changes unsaved.</summary>
+    Sub OpenAndFetch(m As frmMain, file As String)
+        OpenFile(m, file)
+        Answer(DialogResult.Yes)
+        m.MenuItemイベントログ取得.PerformClick()
+    End Sub
+
     ''' <summary>
     ''' Installs the shipped ini with the given lines added to its [Setting] section, starts the
     ''' program, runs body once the main window is up, then closes the window.
@@ -69,11 +76,6 @@ Module App
         Answer(DialogResult.No)
         For Each a In given : Answers.Enqueue(a) : Next
         App.Body = body
-        OnUiThread(AddressOf mdlMain.Main)
-    End Sub
-
-    ''' <summary>Runs code of the program on a thread with a message loop, answering its dialogs.</summary>
-    Sub OnUiThread(code As Action)
         Messages.Clear()
         Answered.Clear()
         Failure = Nothing
@@ -82,7 +84,7 @@ Module App
                 Dim timer As New Windows.Forms.Timer With {.Interval = 100, .Enabled = True}
                 AddHandler timer.Tick, AddressOf OnTick
                 Try
-                    code()
+                    mdlMain.Main()
                 Catch ex As Exception
                     Failure = ex
                 End Try

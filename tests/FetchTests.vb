@@ -55,9 +55,7 @@ Public Class FetchTests
     Sub FetchAfterAFileAddsOnlyNewerEntries()
         Dim log = TempFile("until-november.log", "2026/11/02 09:00:00,起動,", "2026/11/02 18:30:00,終了,", "2026/11/04 09:10:00,起動,")
         Run(Sub(m)
-                OpenFile(m, log)
-                Answer(DialogResult.Yes)
-                m.MenuItemイベントログ取得.PerformClick()
+                OpenAndFetch(m, log)
                 Assert.Equal("現在のデータに追加でイベントログを取得します", Messages.Last())
                 ' The open start is dropped and fetched again, so nothing before it is doubled.
                 Assert.Equal(Sessions.Skip(2), Rows(m.ListView2, 1, 2, 3))
