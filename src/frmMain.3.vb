@@ -479,7 +479,7 @@ Err_Exit:
 
     Private Sub ListView2_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ListView1.DragEnter, ListView2.DragEnter
         ' ドラッグ中のデータが利用可能な形式か確認する
-        If e.Data.GetDataPresent(DataFormats.FileDrop) And CType(e.Data.GetData(DataFormats.FileDrop), String())(0).ToLower.EndsWith(".log") Then
+        If e.Data.GetDataPresent(DataFormats.FileDrop) AndAlso CType(e.Data.GetData(DataFormats.FileDrop), String())(0).ToLower.EndsWith(".log") Then
             e.Effect = DragDropEffects.Copy
         Else
             ' それ以外なら受け付けない

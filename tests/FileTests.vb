@@ -35,12 +35,14 @@ Public Class FileTests
     Sub OpenByDragAndDrop()
         Dim log = TempFile("dropped.log", "2026/11/02 09:00:00,起動,", "2026/11/02 18:00:00,終了,")
         Run(Sub(m)
-                Dim drop = Function(file As String, raise As String)
-                               Dim e As New DragEventArgs(New DataObject(DataFormats.FileDrop, {file}), 0, 0, 0, DragDropEffects.All, DragDropEffects.None)
-                               GetType(Control).GetMethod(raise, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(m.ListView2, {e})
-                               Return e.Effect
-                           End Function
+                Dim dragged = Function(data As DataObject, raise As String)
+                                  Dim e As New DragEventArgs(data, 0, 0, 0, DragDropEffects.All, DragDropEffects.None)
+                                  GetType(Control).GetMethod(raise, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(m.ListView2, {e})
+                                  Return e.Effect
+                              End Function
+                Dim drop = Function(file As String, raise As String) dragged(New DataObject(DataFormats.FileDrop, {file}), raise)
                 Assert.Equal(DragDropEffects.None, drop("notes.txt", "OnDragEnter"))
+                Assert.Equal(DragDropEffects.None, dragged(New DataObject(DataFormats.Text, "notes"), "OnDragEnter"))
                 Assert.Equal(DragDropEffects.Copy, drop(log, "OnDragEnter"))
                 drop(log, "OnDragDrop")
                 Assert.Equal(log & " - PCLog", m.Text)
