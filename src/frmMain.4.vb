@@ -96,13 +96,14 @@ Partial Public Class frmMain
                             Dim strBuff1 As String
                             Dim strBuff2 As String
                             strBuff1 = objListViewItem.SubItems(3).Text
-                            ' Takes the text between the first "(" and the first ")". If the
-                            ' message has no parentheses, Mid gets a negative length and the error
-                            ' handler runs.
-                            strBuff2 = Mid(strBuff1, InStr(strBuff1, "(") + 1, InStr(strBuff1, ")") - InStr(strBuff1, "(") - 1)
-                            strBuff2 = Trim(strBuff2)
-                            strBuff2 = Fun_DateCheck(strBuff2)
-                            objListViewItem.SubItems(3).Text = Strings.Left(strBuff1, InStr(strBuff1, "(")) & strBuff2 & Mid(strBuff1, InStr(strBuff1, ")"))
+                            ' Takes the text between the first "(" and the first ")". A message
+                            ' without them, as in other languages, is kept as it is.
+                            If InStr(strBuff1, "(") > 0 AndAlso InStr(strBuff1, ")") > InStr(strBuff1, "(") Then
+                                strBuff2 = Mid(strBuff1, InStr(strBuff1, "(") + 1, InStr(strBuff1, ")") - InStr(strBuff1, "(") - 1)
+                                strBuff2 = Trim(strBuff2)
+                                strBuff2 = Fun_DateCheck(strBuff2)
+                                objListViewItem.SubItems(3).Text = Strings.Left(strBuff1, InStr(strBuff1, "(")) & strBuff2 & Mid(strBuff1, InStr(strBuff1, ")"))
+                            End If
                             For intCnt2 As Integer = 0 To ListView1.Columns.Count - 1
                                 objListViewItem.SubItems(intCnt2).BackColor = Color.FromArgb(255, 255, 128)   '黄色
                             Next
@@ -239,11 +240,11 @@ ErrEX:
                 Case "異常"
                     If intStart = 1 Then
                         strBuff = ListView1.Items(intCnt1).SubItems(3).Text
-                        strWork = Mid(strBuff, InStr(strBuff, "(") + 1, InStr(strBuff, ")") - InStr(strBuff, "(") - 1)
+                        strWork = Mid(strBuff, InStr(strBuff, "(") + 1, Math.Max(0, InStr(strBuff, ")") - InStr(strBuff, "(") - 1))
                         strWork = Trim(strWork)
                         ' An unexpected shutdown ends the session at the time given in its
-                        ' message. If that time can't be read, the end becomes " ", so the row is
-                        ' still added but with no duration.
+                        ' message. If that time can't be read, or the message has no "(...)", the
+                        ' end becomes " ", so the row is still added but with no duration.
                         If IsDate(strWork) Then
                             strChk(1) = CDate(strWork).ToString("yyyy/MM/dd(ddd) HH:mm")
                         Else

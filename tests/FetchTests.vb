@@ -52,6 +52,28 @@ Public Class FetchTests
     End Sub
 
     <Fact>
+    Sub FetchKeepsAnUnexpectedShutdownWhoseMessageHasNoParentheses()
+        ' A log as Mono reads it (MONO_EVENTLOG_TYPE): one file an entry, ended by a NUL.
+        Dim dir = IO.Directory.CreateDirectory(IO.Path.Combine(Work, "english-log", "System")).FullName
+        Dim shutdown = "The previous system shutdown at 9:15:00 PM on 11/2/2026 was unexpected."
+        Dim entries = {"6005|4|20261102090000000|started", "6008|1|20261103080000000|" & shutdown, "6005|4|20261103080005000|started", "6006|4|20261103170000000|stopped"}
+        For i = 0 To entries.Length - 1
+            Dim f = entries(i).Split("|"c)
+            IO.File.WriteAllText(IO.Path.Combine(dir, (i + 1) & ".log"), String.Join(vbLf, "InstanceID: " & f(0), "EntryType: " & f(1), "Source: EventLog", "Category: 0", "TimeGenerated: " & f(2), "ReplacementStrings: 1", f(3)) & vbNullChar)
+        Next
+        Dim stubLog = Environment.GetEnvironmentVariable("MONO_EVENTLOG_TYPE")
+        Environment.SetEnvironmentVariable("MONO_EVENTLOG_TYPE", "local:" & IO.Path.GetDirectoryName(dir))
+        Try
+            Run(Sub(m)
+                    Assert.Equal({"2026/11/02(月) 09:00:00|起動|", "2026/11/03(火) 08:00:00|異常|" & shutdown, "2026/11/03(火) 08:00:05|起動|", "2026/11/03(火) 17:00:00|終了|"}, Rows(m.ListView1, 1, 2, 3))
+                    Assert.Equal({"2026/11/02(月) 09:00| |", "2026/11/03(火) 08:00|2026/11/03(火) 17:00|9:00"}, Rows(m.ListView2, 1, 2, 3))
+                End Sub, "WarningMsgOff=1")
+        Finally
+            Environment.SetEnvironmentVariable("MONO_EVENTLOG_TYPE", stubLog)
+        End Try
+    End Sub
+
+    <Fact>
     Sub FetchAfterAFileAddsOnlyNewerEntries()
         Dim log = TempFile("until-november.log", "2026/11/02 09:00:00,起動,", "2026/11/02 18:30:00,終了,", "2026/11/04 09:10:00,起動,")
         Run(Sub(m)
