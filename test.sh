@@ -14,5 +14,5 @@ dotnet build "$ROOT/tests/PCLog.Tests.vbproj" -v q -nologo
 export PDF_DIR="$HOME/PDF" HOME=$(mktemp -d)
 cd "$ROOT/tests/bin/Debug/net48"
 mono PCLog.Tests.exe
-# The start with a .log file as the program's argument.
-mono PCLog.Tests.exe "$ROOT/tests/data/sample.log"
+# The start with a .log file as the program's argument, on a machine without a printer (no CUPS).
+CUPS_SERVER="$HOME/no-cups.sock" mono PCLog.Tests.exe "$ROOT/tests/data/sample.log"

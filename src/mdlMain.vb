@@ -74,9 +74,10 @@ Module mdlMain
         If strPrinter = "" Then strPrinter = objPrinter.PrinterSettings.PrinterName
 
         ' 印刷用プリンタートレイ
-        strPrinterTray = Fun_IniGet("Setting", "PrinterTray", objPrinter.DefaultPageSettings.PaperSource.SourceName, "")
-        ' Same fallback as the printer: an empty tray name becomes the default page source.
-        If strPrinterTray = "" Then strPrinterTray = objPrinter.DefaultPageSettings.PaperSource.SourceName
+        strPrinterTray = Fun_IniGet("Setting", "PrinterTray", "", "")
+        ' A missing or empty tray name becomes the default page source, which only an installed
+        ' printer has.
+        If strPrinterTray = "" AndAlso objPrinter.PrinterSettings.IsValid Then strPrinterTray = objPrinter.DefaultPageSettings.PaperSource.SourceName
 
         ' 起動時に警告画面を表示しないか設定
         blnWarningMsgOff = CBool(IIf(Fun_IniGet("Setting", "WarningMsgOff", "0", "") = "1", True, False))
