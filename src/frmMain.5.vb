@@ -213,6 +213,7 @@ ErrTrap:
         Dim ArrData() As String
         Dim ArrLine() As String
         Dim LItem As ListViewItem
+        Dim LItems As New List(Of ListViewItem)
         Dim BytPermission As DialogResult
         Dim intCnt As Integer
         Dim intCnt2 As Integer
@@ -254,14 +255,15 @@ ErrTrap:
         ToolStripProgressBar1.Maximum = UBound(ArrData) + 1
         ToolStripProgressBar1.Visible = True
 
-        ListView1.Items.Clear()
+        ' The rows are read aside first, so a bad line leaves the open list as it was.
         For intCnt = 0 To UBound(ArrData)
             ToolStripProgressBar1.Value += 1
             ' Reading ends at the first empty line; any lines after it are ignored.
             If ArrData(intCnt) = "" Then Exit For
 
             ArrLine = Split(ArrData(intCnt), ",")
-            LItem = ListView1.Items.Add("")
+            LItem = New ListViewItem("")
+            LItems.Add(LItem)
             ' SubItems(0) is the blank item text, so the three fields sit at subitems 1 to 3.
             ' Fun_FileOutput reads them back from the same indexes.
             LItem.SubItems.Add(CDate(ArrLine(0)).ToString("yyyy/MM/dd(ddd) HH:mm:ss"))
@@ -281,6 +283,8 @@ ErrTrap:
                 Next intCnt2
             End If
         Next intCnt
+        ListView1.Items.Clear()
+        ListView1.Items.AddRange(LItems.ToArray())
         ' -2 lets the ListView size the last column to fill the remaining width.
         ListView1.Columns.Item(ListView1.Columns.Count - 1).Width = -2
         If ListView1.Items.Count > 0 Then

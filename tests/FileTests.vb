@@ -136,9 +136,18 @@ Public Class FileTests
     End Sub
 
     <Fact>
-    Sub FailedLoadIsLogged()
+    Sub FailedLoadIsLoggedAndKeepsTheOpenFile()
         Dim empty = TempFile("empty.log")
+        Dim kept = TempFile("kept.log", "2026/11/02 09:00:00,起動,", "2026/11/02 18:00:00,終了,")
+        Dim shortRow = TempFile("short-row.log", "2026/11/03 09:00:00,起動,", "2026/11/03 18:00:00")
         Run(Sub(m)
+                OpenFile(m, kept)
+                AnswerFile(shortRow)
+                Answer(DialogResult.OK)
+                m.MenuItem開く.PerformClick()
+                Assert.StartsWith("ファイル入力エラー", Messages.Last())
+                Assert.Equal(kept & " - PCLog", m.Text)
+                Assert.Equal({"2026/11/02(月) 09:00:00|起動", "2026/11/02(月) 18:00:00|終了"}, Rows(m.ListView1, 1, 2))
                 AnswerFile(empty)
                 Answer(DialogResult.OK)
                 m.MenuItem開く.PerformClick()
