@@ -26,6 +26,7 @@ Partial Public Class frmMain
         ' The month title is centred across the page width.
         e.Graphics.DrawString(PrintStr, PrintFont, Brushes.Black, OriginX + (e.PageBounds.Width - e.Graphics.MeasureString(PrintStr, PrintFont).Width) / 2, OriginY + 40)
 
+        PrintFont.Dispose()
         PrintFont = New System.Drawing.Font("MS UI Gothic", 10, FontStyle.Regular)
         PrintStr = IIf(mdlMain.blnPrintPCName, mdlMain.strPrintPCName, "") & _
                    IIf(mdlMain.blnPrintUserName, "  " & mdlMain.strPrintUserName, "")
@@ -41,6 +42,7 @@ Partial Public Class frmMain
         e.Graphics.DrawLine(PrintPen, OriginX + 120 + 200, OriginY + 100 - 10, OriginX + 120 + 200, OriginY + 100 + EndDate.Day * 25 + 0)
         e.Graphics.DrawLine(PrintPen, OriginX + 120 + 300, OriginY + 100 - 10, OriginX + 120 + 300, OriginY + 100 + EndDate.Day * 25 + 0)
         e.Graphics.DrawLine(PrintPen, OriginX + 120 + 400, OriginY + 100 - 10, OriginX + 120 + 400, OriginY + 100 + EndDate.Day * 25 + 0)
+        PrintPen.Dispose()
         PrintStr = "0"
         e.Graphics.DrawString(PrintStr, PrintFont, Brushes.Black, OriginX + 120 + 0 - e.Graphics.MeasureString(PrintStr, PrintFont).Width / 2, OriginY + 70)
         PrintStr = "6"
@@ -237,12 +239,18 @@ Partial Public Class frmMain
         PrintStr = mdlMain.strPrintFreeInput
         PrintFont2 = Fun_PrintSizeChg(e, PrintStr, PrintFont, 720)
         e.Graphics.DrawString(PrintStr, PrintFont2, Brushes.Black, OriginX + 50, OriginY + 100 + (EndDate.Day * 25) + 30)
+        PrintFont.Dispose()
+        PrintPenNor.Dispose()
+        PrintPenSel.Dispose()
 
         Exit Sub
 
 Err_Exit:
         ' Any error while drawing is logged and the print job is cancelled.
         Fun_ErrMsgLog("メイン画面_印刷エラー", "")
+        If PrintFont IsNot Nothing Then PrintFont.Dispose()
+        If PrintPenNor IsNot Nothing Then PrintPenNor.Dispose()
+        If PrintPenSel IsNot Nothing Then PrintPenSel.Dispose()
         e.Cancel = True
     End Sub
 #End Region

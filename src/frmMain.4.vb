@@ -160,6 +160,7 @@ Partial Public Class frmMain
         Return True
 ErrEX:
         Call Fun_ErrMsgLog("イベントログ取得エラー", "")
+        log.Close()
         'プログレスバー消去
         ToolStripProgressBar1.Visible = False
         ToolStripStatusLabel1.Text = ""

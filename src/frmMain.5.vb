@@ -24,12 +24,12 @@ Partial Public Class frmMain
         Dim spanTimeEd As TimeSpan
         Dim spanTime As TimeSpan
 
-        clsBitMap = New Bitmap(pBox1.Width, pBox1.Height)
-        clsGraphics = Graphics.FromImage(clsBitMap)
-
         On Error GoTo ErrTrap
         If blnGraphStop Then Return True
         If cmbMonth.Text = "" Then Return True
+
+        clsBitMap = New Bitmap(pBox1.Width, pBox1.Height)
+        clsGraphics = Graphics.FromImage(clsBitMap)
 
         Me.Cursor = Cursors.WaitCursor
         ' The form is re-enabled on both exits, the normal one and ErrTrap.
@@ -47,6 +47,7 @@ Partial Public Class frmMain
         clsGraphics.DrawLine(penCalLine, 205, 15, 205, 702)
         clsGraphics.DrawLine(penCalLine, 305, 15, 305, 702)
         clsGraphics.DrawLine(penCalLine, 405, 15, 405, 702)
+        penCalLine.Dispose()
         strText = "0"
         clsGraphics.DrawString(strText, fontText, Brushes.Black, 5 - (clsGraphics.MeasureString(strText, fontText).Width / 2), 0)
         strText = "6"
@@ -57,6 +58,7 @@ Partial Public Class frmMain
         clsGraphics.DrawString(strText, fontText, Brushes.Black, 305 - (clsGraphics.MeasureString(strText, fontText).Width / 2), 0)
         strText = "24"
         clsGraphics.DrawString(strText, fontText, Brushes.Black, 405 - (clsGraphics.MeasureString(strText, fontText).Width / 2), 0)
+        fontText.Dispose()
 
         clrPenLine = New Pen(clrGraphColorNor, 10)
         clrPenLineSel = New Pen(clrGraphColorSel, 10)
@@ -187,7 +189,10 @@ Partial Public Class frmMain
             End If
         Next intCnt
         clsGraphics.Dispose()
+        clrPenLine.Dispose()
+        clrPenLineSel.Dispose()
 
+        If pBox1.Image IsNot Nothing Then pBox1.Image.Dispose()
         pBox1.Image = clsBitMap
 
         ToolStripProgressBar1.Visible = False
@@ -201,6 +206,7 @@ Partial Public Class frmMain
 
 ErrTrap:
         Call Fun_ErrMsgLog("グラフ作成エラー", "")
+        If clsGraphics IsNot Nothing Then clsGraphics.Dispose()
         ToolStripProgressBar1.Visible = False
         ToolStripStatusLabel3.Text = ""
         StatusStrip1.Refresh()
