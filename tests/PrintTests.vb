@@ -60,6 +60,11 @@ Public Class PrintTests
                 AddHandler m.PrintDocument1.PrintPage, Sub() pages += 1
                 Answer(Sub(f)
                            preview = TryCast(f, PrintPreviewDialog)
+                           ' The page is drawn when the dialog first paints, later on a busy machine.
+                           Dim wait = Stopwatch.StartNew()
+                           While pages = 0 AndAlso wait.Elapsed.TotalSeconds < 30
+                               Application.DoEvents()
+                           End While
                            f.Close()
                        End Sub)
                 m.ToolStripButton印刷プレビュー.PerformClick()
