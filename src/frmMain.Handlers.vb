@@ -327,7 +327,7 @@ Err_Exit:
     End Sub
 
     Private Sub MenuItemReadme_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemReadme.Click, ToolStripButtonReadme.Click
-        Fun_ShowFlie(My.Application.Info.DirectoryPath & "\Readme.txt")
+        Fun_ShowFile(My.Application.Info.DirectoryPath & "\Readme.txt")
     End Sub
 
     Private Sub MenuItem注意事項_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem注意事項.Click

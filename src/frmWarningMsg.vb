@@ -51,7 +51,7 @@ Public Class frmWarningMsg
     Private Sub llblReadme_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles llblReadme.LinkClicked
 
         ' Readmeファイルを開く
-        Call Fun_ShowFlie(My.Application.Info.DirectoryPath & "\Readme.txt")
+        Call Fun_ShowFile(My.Application.Info.DirectoryPath & "\Readme.txt")
 
     End Sub
     ''' <summary>

@@ -75,7 +75,7 @@ Module mdlCommon
     End Function
 
     '確認してファイルを表示
-    Public Function Fun_ShowFlie(strFilePath As String) As Boolean
+    Public Function Fun_ShowFile(strFilePath As String) As Boolean
 
         If IO.File.Exists(strFilePath) = False Then
             MessageBox.Show("ファイルが見つかりません" & vbNewLine & vbNewLine & strFilePath, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
