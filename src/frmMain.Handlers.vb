@@ -301,7 +301,7 @@ Err_Exit:
 
         ' Encoding.Default writes in the system ANSI code page.
         File.WriteAllLines(SaveFileDialog1.FileName, ArrWork, System.Text.Encoding.Default)
-        MessageBox.Show("保存しました" & Chr(13) & Chr(10) & Chr(13) & Chr(10) & SaveFileDialog1.FileName, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Information)
+        MessageBox.Show("保存しました" & vbCrLf & vbCrLf & SaveFileDialog1.FileName, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 
     Private Sub MenuItem終了_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem終了.Click

@@ -51,7 +51,7 @@ Public Class frmPrinterSetting
     Private Sub btnPrinterProperty_Click(sender As Object, e As EventArgs) Handles btnPrinterProperty.Click
         If (cmbPrinter.Text = "") Then Exit Sub
 
-        SHInvokePrinterCommand(Me.Handle.ToInt32, 6, cmbPrinter.Text, "", 1)
+        SHInvokePrinterCommand(Me.Handle.ToInt32, PRINTACTION_DOCUMENTDEFAULTS, cmbPrinter.Text, "", 1)
     End Sub
 
     Private Sub btnOK_Click(sender As Object, e As EventArgs) Handles btnOK.Click
