@@ -220,7 +220,7 @@ ErrTrap:
         Dim ArrLine() As String
         Dim LItem As ListViewItem
         Dim LItems As New List(Of ListViewItem)
-        Dim BytPermission As DialogResult
+        Dim Ans As DialogResult
         Dim intCnt As Integer
         Dim intCnt2 As Integer
 
@@ -231,9 +231,9 @@ ErrTrap:
         End If
 
         If strInputFile <> "" And blnUserEdit = True Then
-            BytPermission = MessageBox.Show("変更内容を保存しますか？", My.Application.Info.Title, MessageBoxButtons.YesNoCancel, MessageBoxIcon.Exclamation)
-            If BytPermission = DialogResult.Cancel Then Return False
-            If BytPermission = DialogResult.Yes Then
+            Ans = MessageBox.Show("変更内容を保存しますか？", My.Application.Info.Title, MessageBoxButtons.YesNoCancel, MessageBoxIcon.Exclamation)
+            If Ans = DialogResult.Cancel Then Return False
+            If Ans = DialogResult.Yes Then
                 MenuItem保存.PerformClick()
                 ' If the form is still marked as edited, the save did not complete, so the load is
                 ' abandoned and the current entries stay.

@@ -266,7 +266,7 @@ Err_Exit:
     End Sub
 
     Private Sub MenuItem使用時間ファイル出力_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem使用時間ファイル出力.Click
-        Dim StartTime As String
+        Dim CsvLine As String
 
         If ListView2.Items.Count = 0 Then
             MessageBox.Show("出力するデータがありません", My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -289,14 +289,14 @@ Err_Exit:
         For lngIndex As Integer = 0 To ListView2.Items.Count - 1
             ' A session without a readable end time gets an empty field, so every line keeps three
             ' columns.
-            StartTime = CDate(ListView2.Items(lngIndex).SubItems(1).Text).ToString("yyyy/MM/dd HH:mm") & ","
+            CsvLine = CDate(ListView2.Items(lngIndex).SubItems(1).Text).ToString("yyyy/MM/dd HH:mm") & ","
             If IsDate(ListView2.Items(lngIndex).SubItems(2).Text) Then
-                StartTime = StartTime & CDate(ListView2.Items(lngIndex).SubItems(2).Text).ToString("yyyy/MM/dd HH:mm") & ","
+                CsvLine = CsvLine & CDate(ListView2.Items(lngIndex).SubItems(2).Text).ToString("yyyy/MM/dd HH:mm") & ","
             Else
-                StartTime = StartTime & ","
+                CsvLine = CsvLine & ","
             End If
-            StartTime = StartTime & ListView2.Items(lngIndex).SubItems(3).Text
-            ArrWork(lngIndex + 1) = StartTime
+            CsvLine = CsvLine & ListView2.Items(lngIndex).SubItems(3).Text
+            ArrWork(lngIndex + 1) = CsvLine
         Next
 
         ' Encoding.Default writes in the system ANSI code page.
