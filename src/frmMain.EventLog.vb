@@ -130,11 +130,11 @@ Partial Public Class frmMain
             ' The months are compared as "yyyy/MM/01" strings, which sort in date order because
             ' every field is zero-padded. If the first row is 2022/05 and the last is 2022/07, the
             ' list is 2022年07月, 2022年06月, 2022年05月.
-            If datDate.ToString("yyyy/MM/01") > CDate(DateAdd(DateInterval.Month, intCnt1, CDate(CDate(ListView1.Items(ListView1.Items.Count - 1).SubItems(1).Text).ToString("yyyy/MM/01")))).ToString("yyyy/MM/01") Then
+            If datDate.ToString("yyyy/MM/01") > DateAdd(DateInterval.Month, intCnt1, CDate(CDate(ListView1.Items(ListView1.Items.Count - 1).SubItems(1).Text).ToString("yyyy/MM/01"))).ToString("yyyy/MM/01") Then
                 Exit Do
             End If
 
-            cmbMonth.Items.Add(CDate(DateAdd(DateInterval.Month, intCnt1, CDate(CDate(ListView1.Items(ListView1.Items.Count - 1).SubItems(1).Text).ToString("yyyy/MM/01")))).ToString("yyyy年MM月"))
+            cmbMonth.Items.Add(DateAdd(DateInterval.Month, intCnt1, CDate(CDate(ListView1.Items(ListView1.Items.Count - 1).SubItems(1).Text).ToString("yyyy/MM/01"))).ToString("yyyy年MM月"))
         Loop
         ' blnGraphStop is True only while index 0, the newest month, is selected here.
         blnGraphStop = True

@@ -80,20 +80,20 @@ Module mdlMain
         If strPrinterTray = "" AndAlso objPrinter.PrinterSettings.IsValid Then strPrinterTray = objPrinter.DefaultPageSettings.PaperSource.SourceName
 
         ' 起動時に警告画面を表示しないか設定
-        blnWarningMsgOff = CBool(IIf(Fun_IniGet("Setting", "WarningMsgOff", "0", "") = "1", True, False))
+        blnWarningMsgOff = Fun_IniGet("Setting", "WarningMsgOff", "0", "") = "1"
         ' 起動時に自動でログ取得するか設定
-        blnAutoLogGet = CBool(IIf(Fun_IniGet("Setting", "AutoLogGet", "1", "") = "1", True, False))
+        blnAutoLogGet = Fun_IniGet("Setting", "AutoLogGet", "1", "") = "1"
         ' 時間表示形式（0:◯時間◯分表示, 1:◯時間表示, 2:◯分表示）
         intTimeFormat = CInt(Fun_IniGet("Setting", "TimeFormat", "0", ""))
         ' 選択したグラフの色を変更するか
-        blnGraphSelColor = CBool(IIf(Fun_IniGet("Setting", "GraphSelColor", "1", "") = "1", True, False))
+        blnGraphSelColor = Fun_IniGet("Setting", "GraphSelColor", "1", "") = "1"
         ' グラフ表示色(通常)
         clrGraphColorNor = System.Drawing.ColorTranslator.FromHtml(Fun_IniGet("Setting", "GraphColorNor", "SteelBlue", ""))
         ' グラフ表示色(選択中)
         clrGraphColorSel = System.Drawing.ColorTranslator.FromHtml(Fun_IniGet("Setting", "GraphColorSel", "IndianRed", ""))
 
         ' PC:マシン名を印刷する
-        blnPrintPCName = CBool(IIf(Fun_IniGet("Setting", "PrintPCNameCk", "1", "") = "1", True, False))
+        blnPrintPCName = Fun_IniGet("Setting", "PrintPCNameCk", "1", "") = "1"
         ' "(未設定)" marks "no label entered" and is replaced, so that exact text can never be
         ' printed as the label.
         strPrintPCName = Fun_IniGet("Setting", "PrintPCName", "(未設定)", "")
@@ -101,7 +101,7 @@ Module mdlMain
         If strPrintPCName = "(未設定)" Then strPrintPCName = "PC: " & Environment.MachineName
 
         ' USER:ユーザー名を印刷する
-        blnPrintUserName = CBool(IIf(Fun_IniGet("Setting", "PrintUserNameCk", "1", "") = "1", True, False))
+        blnPrintUserName = Fun_IniGet("Setting", "PrintUserNameCk", "1", "") = "1"
         strPrintUserName = Fun_IniGet("Setting", "PrintUserName", "(未設定)", "")
         ' With no label set, this prints "User: " followed by the logged-on user name.
         If strPrintUserName = "(未設定)" Then strPrintUserName = "User: " & Environment.UserName
