@@ -109,14 +109,13 @@ Module mdlCommon
     '印刷やプレビューのための用紙設定
     Public Function Fun_PrinterSet(pDocument As System.Drawing.Printing.PrintDocument, pPreviewDialog As PrintPreviewDialog, pKind As Printing.PaperKind, strVH As String, blnPrint As Boolean, blnPrintMsg As Boolean) As Boolean
 
-        Dim pDoc As System.Drawing.Printing.PrintDocument = pDocument
         Dim blnOK As Boolean
 
         'プリンターの確認
         blnOK = False
         For Each strMember As Object In System.Drawing.Printing.PrinterSettings.InstalledPrinters
             If strMember.ToString = strPrinter Then
-                pDoc.PrinterSettings.PrinterName = strPrinter
+                pDocument.PrinterSettings.PrinterName = strPrinter
                 blnOK = True
                 Exit For
             End If
@@ -127,41 +126,40 @@ Module mdlCommon
         End If
 
         '用紙の設定（給紙方法の設定）
-        For Each pSource As Printing.PaperSource In pDoc.PrinterSettings.PaperSources
+        For Each pSource As Printing.PaperSource In pDocument.PrinterSettings.PaperSources
             If pSource.SourceName = strPrinterTray Then
-                pDoc.DefaultPageSettings.PaperSource = pSource
+                pDocument.DefaultPageSettings.PaperSource = pSource
                 Exit For
             End If
         Next
 
         '用紙サイズの設定
-        For Each p As Printing.PaperSize In pDoc.PrinterSettings.PaperSizes
+        For Each p As Printing.PaperSize In pDocument.PrinterSettings.PaperSizes
             If p.Kind = pKind Then
-                pDoc.DefaultPageSettings.PaperSize = p
+                pDocument.DefaultPageSettings.PaperSize = p
                 Exit For
             End If
         Next
         If strVH = "V" Then
-            pDoc.DefaultPageSettings.Landscape = False
+            pDocument.DefaultPageSettings.Landscape = False
         ElseIf strVH = "H" Then
-            pDoc.DefaultPageSettings.Landscape = True
+            pDocument.DefaultPageSettings.Landscape = True
         End If
 
         '印刷するならメッセージを表示しプリンタへ送る
         If blnPrint = True Then
             If blnPrintMsg = True Then
-                If MessageBox.Show(pDoc.DocumentName & " を印刷します" & vbNewLine & vbNewLine & "プリンター: " & strPrinter & vbNewLine & "給紙方法: " & strPrinterTray & vbNewLine & "用紙サイズ: " & pKind.ToString, My.Application.Info.Title, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then
+                If MessageBox.Show(pDocument.DocumentName & " を印刷します" & vbNewLine & vbNewLine & "プリンター: " & strPrinter & vbNewLine & "給紙方法: " & strPrinterTray & vbNewLine & "用紙サイズ: " & pKind.ToString, My.Application.Info.Title, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then
                     Return False
                 End If
             End If
-            pDoc.Print()
+            pDocument.Print()
         Else
             pPreviewDialog.Document = pDocument
             pPreviewDialog.StartPosition = FormStartPosition.CenterParent
             pPreviewDialog.Size = CType(IIf(strVH = "V", New Size(600, 800), New Size(800, 600)), Size)
             pPreviewDialog.ShowDialog()
         End If
-        pDoc = Nothing
 
         Return True
 
