@@ -353,8 +353,7 @@ ErrEX:
         Me.Enabled = True
         Me.Cursor = Cursors.Default
 
-        ' Nothing converts to False for a Boolean result.
-        Return Nothing
+        Return False
     End Function
 
 End Class
